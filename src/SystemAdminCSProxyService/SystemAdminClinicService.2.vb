@@ -438,10 +438,9 @@ Partial Public Class SystemAdminClinicService
 
 
     ''' <summary>
-    ''' This overload is not part of ISystemAdminClinicService, so callers reach it only through
-    ''' this class. It differs from the parameterless overload only in the suppressRelogin check.
+    ''' It differs from the parameterless overload only in the suppressRelogin check.
     ''' </summary>
-    Public Function GetProgramParticipation(ByVal suppressRelogin As Boolean) As ProgramParticipationDatasetEntity
+    Public Function GetProgramParticipation(ByVal suppressRelogin As Boolean) As ProgramParticipationDatasetEntity Implements ISystemAdminClinicService.GetProgramParticipation
 
         Dim obj As ProgramParticipationDatasetEntity = Nothing
         Try

@@ -1,7 +1,6 @@
 Imports TALMEBEX.SystemAdministration.ServiceInterfaces
 Imports MSDN = TALMEBEX.Services.SystemAdministration.BusinessObjects
 Imports MSB = TALMEBEX.Services.Base.BusinessObjects
-Imports MS = TALMEBEX.SystemAdminServices
 Imports Microsoft.Practices.CompositeUI
 Imports Microsoft.Practices.CompositeUI.Collections
 Imports Microsoft.Practices.CompositeUI.Utility

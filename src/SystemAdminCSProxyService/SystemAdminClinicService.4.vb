@@ -23,7 +23,7 @@ Partial Public Class SystemAdminClinicService
     ''' On a non-fault error, the user's choice from ReThrowException decides between retrying,
     ''' returning what data holds, or closing the application.
     ''' </summary>
-    Public Function GetSurvey(ByVal Id As Guid) As SurveyDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetSurvey
+    Public Function GetSurvey(ByVal Id As Guid) As SurveyDatasetEntity Implements ISystemAdminClinicService.GetSurvey
         Dim data As SurveyDatasetEntity = Nothing
         Dim miscInfoEntryID As System.Guid
         Try
@@ -79,7 +79,7 @@ Partial Public Class SystemAdminClinicService
     ''' Saving carries the session inside the entity rather than as a separate argument. For that
     ''' reason entity.SessionID is brought up to date before the send and again after a re-login.
     ''' </summary>
-    Public Function SaveSurvey(ByVal Id As Guid, ByVal entity As SurveyDatasetEntity) As SurveyDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.SaveSurvey
+    Public Function SaveSurvey(ByVal Id As Guid, ByVal entity As SurveyDatasetEntity) As SurveyDatasetEntity Implements ISystemAdminClinicService.SaveSurvey
         Dim data As SurveyDatasetEntity = Nothing
         Dim miscInfoEntryID As System.Guid
         Dim reloginSessionID As System.Guid
@@ -137,7 +137,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function GetNewSurvey() As SurveyDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetNewSurvey
+    Public Function GetNewSurvey() As SurveyDatasetEntity Implements ISystemAdminClinicService.GetNewSurvey
         ' Starts as an empty entity. Paths that neither get a result from the service nor retry
         ' therefore hand the caller this object rather than Nothing.
         Dim data As SurveyDatasetEntity = New SurveyDatasetEntity()
@@ -176,7 +176,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function GetSurveySearchResults(ByVal surveyName As String, ByVal clinicID As System.Nullable(Of Integer), ByVal localAgencyID As System.Nullable(Of Short), ByVal startDate As System.Nullable(Of Date), ByVal endDate As System.Nullable(Of Date)) As SurveySearchResultsDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetSurveySearchResults
+    Public Function GetSurveySearchResults(ByVal surveyName As String, ByVal clinicID As System.Nullable(Of Integer), ByVal localAgencyID As System.Nullable(Of Short), ByVal startDate As System.Nullable(Of Date), ByVal endDate As System.Nullable(Of Date)) As SurveySearchResultsDatasetEntity Implements ISystemAdminClinicService.GetSurveySearchResults
 
         Dim data As SurveySearchResultsDatasetEntity = New SurveySearchResultsDatasetEntity()
         Dim miscInfoEntryID As System.Guid
@@ -217,7 +217,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function GetWaitList() As WaitlistDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetWaitList
+    Public Function GetWaitList() As WaitlistDatasetEntity Implements ISystemAdminClinicService.GetWaitList
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Try
@@ -258,7 +258,7 @@ Partial Public Class SystemAdminClinicService
     ''' With suppressRelogin set, an expired session skips the flag and Authenticate but is still
     ''' retried.
     ''' </summary>
-    Public Function GetWaitList(ByVal suppressRelogin As Boolean) As WaitlistDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetWaitList
+    Public Function GetWaitList(ByVal suppressRelogin As Boolean) As WaitlistDatasetEntity Implements ISystemAdminClinicService.GetWaitList
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Try
@@ -303,7 +303,7 @@ Partial Public Class SystemAdminClinicService
         Return data
 
     End Function
-    Public Function SaveWaitList(ByVal entity As WaitlistDatasetEntity) As WaitlistDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.SaveWaitList
+    Public Function SaveWaitList(ByVal entity As WaitlistDatasetEntity) As WaitlistDatasetEntity Implements ISystemAdminClinicService.SaveWaitList
         ' Returned as is, an empty entity, when the user's answer neither retries nor closes the
         ' application.
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
@@ -355,7 +355,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function GetSignaturepad() As SignaturePadDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetSignaturepad
+    Public Function GetSignaturepad() As SignaturePadDatasetEntity Implements ISystemAdminClinicService.GetSignaturepad
         Dim data As SignaturePadDatasetEntity = New SignaturePadDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Try
@@ -392,7 +392,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function SaveSignaturepad(ByVal entity As SignaturePadDatasetEntity) As SignaturePadDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.SaveSignaturepad
+    Public Function SaveSignaturepad(ByVal entity As SignaturePadDatasetEntity) As SignaturePadDatasetEntity Implements ISystemAdminClinicService.SaveSignaturepad
         Dim data As SignaturePadDatasetEntity = New SignaturePadDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Dim reloginSessionID As System.Guid
@@ -443,7 +443,7 @@ Partial Public Class SystemAdminClinicService
     End Function
 
 
-    Public Function GetClinicEducator() As ClinicEducatorDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.GetClinicEducator
+    Public Function GetClinicEducator() As ClinicEducatorDatasetEntity Implements ISystemAdminClinicService.GetClinicEducator
         Dim data As ClinicEducatorDatasetEntity = New ClinicEducatorDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Try
@@ -480,7 +480,7 @@ Partial Public Class SystemAdminClinicService
         End Try
         Return data
     End Function
-    Public Function SaveClinicEducator(ByVal entity As ClinicEducatorDatasetEntity) As ClinicEducatorDatasetEntity Implements TALMEBEX.Services.SystemAdministration.Interface.ISystemAdminClinicService.SaveClinicEducator
+    Public Function SaveClinicEducator(ByVal entity As ClinicEducatorDatasetEntity) As ClinicEducatorDatasetEntity Implements ISystemAdminClinicService.SaveClinicEducator
         Dim data As ClinicEducatorDatasetEntity = New ClinicEducatorDatasetEntity()
         Dim miscInfoEntryID As System.Guid
         Dim reloginSessionID As System.Guid

@@ -27,7 +27,7 @@ Namespace SystemAdminCSProxyService
             Try
                 ' A new client is created for each call, including every recursive retry. Using
                 ' disposes it even when the call throws.
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     ' Without a SessionID item the call goes out with Guid.Empty, the default
                     ' value of sessionid.
                     If _workitem.Items.Contains("SessionID") Then
@@ -85,7 +85,7 @@ Namespace SystemAdminCSProxyService
 
             Dim sessionid As Guid
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -127,7 +127,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -169,7 +169,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -214,7 +214,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -254,7 +254,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -296,7 +296,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -344,7 +344,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -386,7 +386,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     ' With no work item the entity is sent with whatever SessionID it already
                     ' carries.
                     If Not _workitem Is Nothing AndAlso _workitem.Items.Contains("SessionID") Then
@@ -446,7 +446,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If
@@ -488,7 +488,7 @@ Namespace SystemAdminCSProxyService
             Dim sessionid As Guid
 
             Try
-                Using ws As New SystemAdminClinicServices.SystemAdminClinicServicesServiceClient(_endPoint)
+                Using ws As New SystemAdminClinicServicesServiceClient(_endPoint)
                     If _workitem.Items.Contains("SessionID") Then
                         sessionid = DirectCast(_workitem.Items.Get("SessionID"), Guid)
                     End If

@@ -209,7 +209,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " GetFMGrowingSeason "
         ' Declarations
-        Public Function GetFMGrowingSeason(ByVal stateAbbreviation As String) As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetFMGrowingSeason
+        Public Function GetFMGrowingSeason(ByVal stateAbbreviation As String) As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity Implements ISystemAdminClinicService.GetFMGrowingSeason
 
             ' Loads the growing season for one state. The work item must already be set, because
             ' it is read here without a null check. An expired session leads to a fresh login and
@@ -286,7 +286,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " SaveFMGrowingSeason "
         ' Declarations
-        Public Function SaveFMGrowingSeason(ByVal entity As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity, ByVal stateAbbreviation As String) As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.SaveFMGrowingSeason
+        Public Function SaveFMGrowingSeason(ByVal entity As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity, ByVal stateAbbreviation As String) As TALMEBEX.Services.SystemAdministration.BusinessObjects.FMGrowingSeasonDatasetEntity Implements ISystemAdminClinicService.SaveFMGrowingSeason
 
             ' Saves the growing season for one state. The session travels inside the entity, and
             ' an expired session is renewed before the same entity is sent again.
@@ -362,7 +362,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " GetHotCardReasons "
         ' Declarations
-        Public Function GetHotCardReasons() As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetHotCardReasons
+        Public Function GetHotCardReasons() As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity Implements ISystemAdminClinicService.GetHotCardReasons
 
             ' Same flow as GetFMGrowingSeason, with the session as the only argument to the
             ' server.
@@ -420,7 +420,7 @@ Namespace SystemAdminCSProxyService
         ''' Same flow as the parameterless overload, except that the first expired-session fault can
         ''' skip the login step.
         ''' </summary>
-        Public Function GetHotCardReasons(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetHotCardReasons
+        Public Function GetHotCardReasons(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity Implements ISystemAdminClinicService.GetHotCardReasons
 
             Dim returnValue As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity = Nothing
 
@@ -485,7 +485,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " GetGrowthData "
         ' Declarations
-        Public Function GetGrowthData() As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetGrowthData
+        Public Function GetGrowthData() As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity Implements ISystemAdminClinicService.GetGrowthData
 
             ' Same flow as GetFMGrowingSeason, with the session as the only argument to the
             ' server.
@@ -543,7 +543,7 @@ Namespace SystemAdminCSProxyService
         ''' Same flow as the parameterless overload, except that the first expired-session fault can
         ''' skip the login step.
         ''' </summary>
-        Public Function GetGrowthData(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetGrowthData
+        Public Function GetGrowthData(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity Implements ISystemAdminClinicService.GetGrowthData
 
             Dim returnValue As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity = Nothing
 
@@ -604,7 +604,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " GetIncomeGuidelines "
         ' Declarations
-        Public Function GetIncomeGuidelines() As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetIncomeGuidelines
+        Public Function GetIncomeGuidelines() As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity Implements ISystemAdminClinicService.GetIncomeGuidelines
 
             ' Same flow as GetFMGrowingSeason, with the session as the only argument to the
             ' server.
@@ -663,7 +663,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " SaveIncomeGuidelines "
         ' Declarations
-        Public Function SaveIncomeGuidelines(ByVal entity As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity) As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.SaveIncomeGuidelines
+        Public Function SaveIncomeGuidelines(ByVal entity As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity) As TALMEBEX.Services.SystemAdministration.BusinessObjects.IncomeGuidelinesDatasetEntity Implements ISystemAdminClinicService.SaveIncomeGuidelines
 
             ' Same stamping and re-login flow as SaveFMGrowingSeason. The caller's entity is
             ' changed.
@@ -738,7 +738,7 @@ Namespace SystemAdminCSProxyService
 
 #Region " GetInterviewStarters "
         ' Declarations
-        Public Function GetInterviewStarters() As TALMEBEX.Services.SystemAdministration.BusinessObjects.InterviewStartersDatasetEntity Implements TALMEBEX.Infrastructure.Interface.Common.ISystemAdminClinicService.GetInterviewStarters
+        Public Function GetInterviewStarters() As TALMEBEX.Services.SystemAdministration.BusinessObjects.InterviewStartersDatasetEntity Implements ISystemAdminClinicService.GetInterviewStarters
 
             ' Same flow as GetFMGrowingSeason, with the session as the only argument to the
             ' server.
