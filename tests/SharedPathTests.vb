@@ -6,6 +6,7 @@ Imports System.Threading.Tasks
 Imports Stubs
 Imports TALMEBEX.Services.Base.BusinessObjects
 Imports TALMEBEX.Services.SystemAdministration.BusinessObjects
+Imports TALMEBEX.SystemAdminCSProxyService
 Imports Xunit
 
 ''' <summary>
@@ -47,11 +48,18 @@ Public Class SharedPathTests
     End Sub
 
     <Fact>
-    Public Sub SuppressedReloginStillGetsTheDataThroughTheRepeatedCall()
-        EndSession()
+    Public Sub SuppressedReloginRethrowsTheExpiredSessionWithoutLoggingIn()
+        Dim expired As Guid = EndSession()
 
-        Assert.Equal(Id, Service.GetRisk(suppressRelogin:=True).ParticipantRiskCodeList(0).ID)
-        Assert.Equal(True, RootWorkItem.Items.Get("SetForLoginAgain"))
+        Dim calls As Func(Of Object)() = {
+            Function() Service.GetRisk(suppressRelogin:=True), Function() Service.GetProgramParticipation(True),
+            Function() Service.GetFMGrowingSeasonReadonly(True), Function() Service.GetWaitList(True),
+            Function() Service.GetBloodWorkRiskValues(True), Function() Service.GetIncomeGuidelinesReadOnly(True)}
+        For Each suppressedCall As Func(Of Object) In calls
+            Assert.StartsWith("Session does not exist", Assert.Throws(Of Exception)(Sub() suppressedCall()).Message)
+        Next
+        Assert.False(RootWorkItem.Items.Contains("SetForLoginAgain"))
+        Assert.Equal(expired, RootWorkItem.Items.Get("SessionID"))
     End Sub
 
     <Fact>
@@ -116,6 +124,16 @@ Public Class SharedPathTests
         Dim risk As RiskDatasetEntity = Service.GetRisk()
         answer.Wait()
         Assert.Equal(Id, risk.ParticipantRiskCodeList(0).ID)
+    End Sub
+
+    <Fact>
+    Public Sub LostConnectionWithoutAWorkItemIsThrownWithoutRetrying()
+        Servers.Server.Stop()
+        Try
+            Assert.Throws(Of Exception)(Sub() Call New SystemAdminClinicService().SaveFMGrowingSeason(New FMGrowingSeasonDatasetEntity(), "OK"))
+        Finally
+            Servers.Server.Start()
+        End Try
     End Sub
 
     <Fact>

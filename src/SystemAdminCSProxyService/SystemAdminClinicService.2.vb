@@ -47,8 +47,7 @@ Partial Public Class SystemAdminClinicService
             ' retry.
             If TalmebexEx.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
 
-                ' suppressRelogin skips only the login. The retry below still runs, and it calls
-                ' the parameterless overload, so the flag is not passed on.
+                ' With suppressRelogin the fault is rethrown: no login and no retry.
                 If (suppressRelogin = False) Then
                     ' The flag goes on the root work item, not this one. It is added before
                     ' Authenticate runs, so it is already present during authentication.
@@ -56,11 +55,13 @@ Partial Public Class SystemAdminClinicService
                     ' Passing True makes the lookup throw when no IAuthenticationService is
                     ' registered, instead of returning Nothing.
                     _workitem.Services.Get(Of Microsoft.Practices.CompositeUI.Services.IAuthenticationService)(True).Authenticate()
+                Else
+                    ReThrowException(TalmebexEx)
                 End If
                
 
-                ' Each retry is a recursive call. If the service keeps reporting a missing
-                ' session, login and call repeat with no upper bound.
+                ' Each retry after a login is a recursive call. If the service keeps reporting a
+                ' missing session, login and call repeat with no upper bound.
                 obj = GetInterviewStarters()
 
             Else
@@ -78,7 +79,7 @@ Partial Public Class SystemAdminClinicService
             Dim ret As MsgBoxResult = ReThrowException(ex)
             If Not ret.Equals(Nothing) Then
                 If ret.Equals(MsgBoxResult.Retry) Then
-                    obj = GetInterviewStarters()
+                    obj = GetInterviewStarters(suppressRelogin)
                 Else
                     CloseApplication()
                 End If
@@ -438,7 +439,8 @@ Partial Public Class SystemAdminClinicService
 
 
     ''' <summary>
-    ''' It differs from the parameterless overload only in the suppressRelogin check.
+    ''' It differs from the parameterless overload only in the suppressRelogin check: with it set, an
+    ''' expired session is rethrown instead of leading to a login.
     ''' </summary>
     Public Function GetProgramParticipation(ByVal suppressRelogin As Boolean) As ProgramParticipationDatasetEntity Implements ISystemAdminClinicService.GetProgramParticipation
 
@@ -457,18 +459,18 @@ Partial Public Class SystemAdminClinicService
         Catch TalmebexEx As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
             If TalmebexEx.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
 
-                ' With suppressRelogin True only the login step is skipped. The retry below still
-                ' runs and goes through the parameterless overload, which logs in on its own if
-                ' the session is still reported missing.
+                ' With suppressRelogin True the fault is rethrown, so neither a login nor the
+                ' retry below takes place.
                 If (suppressRelogin = False) Then
 
                     _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                     _workitem.Services.Get(Of Microsoft.Practices.CompositeUI.Services.IAuthenticationService)(True).Authenticate()
+                Else
+                    ReThrowException(TalmebexEx)
                 End If
 
 
-                ' Only the login is skipped under suppressRelogin. This retry runs in every case,
-                ' and a second missing-session fault inside it logs in regardless of the flag.
+                ' This retry runs only after the login above.
                 obj = GetProgramParticipation()
             Else
                 ReThrowException(TalmebexEx)
@@ -479,7 +481,7 @@ Partial Public Class SystemAdminClinicService
             Dim ret As MsgBoxResult = ReThrowException(ex)
             If Not ret.Equals(Nothing) Then
                 If ret.Equals(MsgBoxResult.Retry) Then
-                    obj = GetProgramParticipation()
+                    obj = GetProgramParticipation(suppressRelogin)
                 Else
                     CloseApplication()
                 End If

@@ -181,7 +181,8 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' suppressRelogin skips only the flag and Authenticate on this first attempt.
+        ''' suppressRelogin rethrows an expired session instead of setting the flag and calling
+        ''' Authenticate.
         ''' </summary>
         Public Function GetReadonlyNutritionEducationTopics(ByVal suppressRelogin As Boolean) As MSDN.NutritionEducationTopicsDatasetEntity Implements ISystemAdminClinicService.GetReadonlyNutritionEducationTopics
             Dim entity As MSDN.NutritionEducationTopicsDatasetEntity = Nothing
@@ -200,9 +201,10 @@ Namespace SystemAdminCSProxyService
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
-                    ' Every retry goes through the parameterless overload, which always logs in on
-                    ' a further expiry. The flag therefore has no effect past the first round.
+                    ' Reached only after a login, so the parameterless overload may log in again.
                     entity = GetReadonlyNutritionEducationTopics()
                 Else
                     ReThrowException(ex)
@@ -215,8 +217,8 @@ Namespace SystemAdminCSProxyService
                 Dim reRunResultValue As MsgBoxResult = ReThrowException(ex)
                 If Not reRunResultValue.Equals(Nothing) Then
                     If reRunResultValue.Equals(MsgBoxResult.Retry) Then
-                        ' This retry also uses the parameterless overload.
-                        entity = GetReadonlyNutritionEducationTopics()
+                        ' The retry keeps suppressRelogin.
+                        entity = GetReadonlyNutritionEducationTopics(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -359,8 +361,7 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' suppressRelogin affects only the first attempt. Every retry goes through GetRisk(),
-        ''' which does log in.
+        ''' suppressRelogin rethrows an expired session instead of logging in.
         ''' </summary>
         Public Function GetRisk(ByVal suppressRelogin As Boolean) As MSDN.RiskDatasetEntity Implements ISystemAdminClinicService.GetRisk
             Dim entity As MSDN.RiskDatasetEntity = Nothing
@@ -379,6 +380,8 @@ Namespace SystemAdminCSProxyService
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
                     ' The parameterless overload handles any further expiry with a login.
                     entity = GetRisk()
@@ -393,7 +396,7 @@ Namespace SystemAdminCSProxyService
                 Dim reRunResultValue As MsgBoxResult = ReThrowException(ex)
                 If Not reRunResultValue.Equals(Nothing) Then
                     If reRunResultValue.Equals(MsgBoxResult.Retry) Then
-                        entity = GetRisk()
+                        entity = GetRisk(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -495,8 +498,7 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' suppressRelogin affects only the first attempt. Retries call GetSurveys(), which always
-        ''' logs in on expiry.
+        ''' suppressRelogin rethrows an expired session instead of logging in.
         ''' </summary>
         Public Function GetSurveys(ByVal suppressRelogin As Boolean) As MSDN.SurveyReadonlyDatasetEntity Implements ISystemAdminClinicService.GetSurveys
             Dim entity As MSDN.SurveyReadonlyDatasetEntity = Nothing
@@ -515,9 +517,10 @@ Namespace SystemAdminCSProxyService
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
-                    ' A second expiry here would trigger a login even when suppressRelogin is
-                    ' True.
+                    ' Reached only when suppressRelogin is False; a second expiry logs in again.
                     entity = GetSurveys()
                 Else
                     ReThrowException(ex)
@@ -530,7 +533,7 @@ Namespace SystemAdminCSProxyService
                 Dim reRunResultValue As MsgBoxResult = ReThrowException(ex)
                 If Not reRunResultValue.Equals(Nothing) Then
                     If reRunResultValue.Equals(MsgBoxResult.Retry) Then
-                        entity = GetSurveys()
+                        entity = GetSurveys(suppressRelogin)
                     Else
                         CloseApplication()
                     End If

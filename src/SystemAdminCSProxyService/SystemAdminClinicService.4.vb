@@ -255,8 +255,8 @@ Partial Public Class SystemAdminClinicService
 
     End Function
     ''' <summary>
-    ''' With suppressRelogin set, an expired session skips the flag and Authenticate but is still
-    ''' retried.
+    ''' With suppressRelogin set, an expired session is rethrown: no flag, no Authenticate, no
+    ''' retry.
     ''' </summary>
     Public Function GetWaitList(ByVal suppressRelogin As Boolean) As WaitlistDatasetEntity Implements ISystemAdminClinicService.GetWaitList
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
@@ -277,10 +277,10 @@ Partial Public Class SystemAdminClinicService
                 If Not suppressRelogin Then
                     _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                     _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                Else
+                    ReThrowException(ex)
                 End If
-                ' The retry goes to the parameterless overload, which does log in again if the
-                ' session is still rejected. suppressRelogin therefore holds only for this first
-                ' attempt.
+                ' With suppressRelogin the fault was rethrown above; the retry follows a login.
                 data = GetWaitList()
             Else
                 ReThrowException(ex)
@@ -292,9 +292,8 @@ Partial Public Class SystemAdminClinicService
             If userAction.Equals(Nothing) Then
 
             ElseIf userAction.Equals(MsgBoxResult.Retry) Then
-                ' This retry also uses the parameterless overload, so suppressRelogin is not
-                ' carried into it.
-                data = GetWaitList()
+                ' The retry keeps suppressRelogin.
+                data = GetWaitList(suppressRelogin)
 
             Else
                 CloseApplication()

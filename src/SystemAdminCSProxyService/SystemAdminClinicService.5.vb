@@ -80,8 +80,8 @@ Namespace SystemAdminCSProxyService
         ''' <returns>Document Values</returns>
         ''' <remarks></remarks>
         Public Function GetBFPCDocumentation(suppressRelogin As Boolean) As BFPCDocumentationDatasetEntity Implements ISystemAdminClinicService.GetBFPCDocumentation
-            ' Same as GetBFPCDocumentation() except that the first re-login after a session fault
-            ' can be skipped.
+            ' Same as GetBFPCDocumentation() except that a session fault can be rethrown instead of
+            ' leading to a re-login.
             Dim obj As New BFPCDocumentationDatasetEntity
             Dim sessionId As Guid
 
@@ -96,14 +96,14 @@ Namespace SystemAdminCSProxyService
 
             Catch ex As FaultException(Of TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' Even with suppressRelogin True, the repeat goes through the parameterless
-                    ' overload, which logs in again if the session is still missing there, so the
-                    ' flag only skips the first re-login.
+                    ' With suppressRelogin True the fault is rethrown: no re-login and no repeat.
                     If suppressRelogin = False Then
                         'Timeout situation
                         'set the variable goes to login page and re-login
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
 
                     'return the value from previous call
@@ -117,7 +117,7 @@ Namespace SystemAdminCSProxyService
                 Dim result As MsgBoxResult = ReThrowException(ex)
                 If Not result.Equals(Nothing) Then
                     If result.Equals(MsgBoxResult.Retry) Then
-                        obj = GetBFPCDocumentation()
+                        obj = GetBFPCDocumentation(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -357,8 +357,8 @@ Namespace SystemAdminCSProxyService
         ''' <returns></returns>
         ''' <remarks></remarks>
         Public Function GetBFPCs(suppressRelogin As Boolean) As BFPCReadOnlyDatasetEntity Implements ISystemAdminClinicService.GetBFPCs
-            ' Same as GetBFPCs() except that the first re-login after a session fault can be
-            ' skipped.
+            ' Same as GetBFPCs() except that a session fault can be rethrown instead of leading to
+            ' a re-login.
             Dim obj As New BFPCReadOnlyDatasetEntity
             Dim sessionId As Guid
 
@@ -373,14 +373,14 @@ Namespace SystemAdminCSProxyService
 
             Catch ex As FaultException(Of TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' As in GetBFPCDocumentation(Boolean), suppressRelogin only skips this
-                    ' re-login; the repeat calls GetBFPCs(), which re-logs in on a second session
-                    ' fault.
+                    ' As in GetBFPCDocumentation(Boolean), suppressRelogin rethrows the fault.
                     If suppressRelogin = False Then
                         'Timeout situation
                         'set the variable goes to login page and re-login
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
 
                     'return the value from previous call
@@ -394,7 +394,7 @@ Namespace SystemAdminCSProxyService
                 Dim result As MsgBoxResult = ReThrowException(ex)
                 If Not result.Equals(Nothing) Then
                     If result.Equals(MsgBoxResult.Retry) Then
-                        obj = GetBFPCs()
+                        obj = GetBFPCs(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -449,8 +449,8 @@ Namespace SystemAdminCSProxyService
             Return obj
         End Function
         ''' <summary>
-        ''' Same as the one-argument overload except that the first re-login after a session fault
-        ''' can be skipped.
+        ''' Same as the one-argument overload except that a session fault can be rethrown instead
+        ''' of leading to a re-login.
         ''' </summary>
         Public Function GetClinicEducators(userId As String, suppressRelogin As Boolean) As ClinicEdudatorReadOnlyDatasetEntity Implements ISystemAdminClinicService.GetClinicEducators
             Dim obj As New ClinicEdudatorReadOnlyDatasetEntity
@@ -467,13 +467,14 @@ Namespace SystemAdminCSProxyService
 
             Catch ex As FaultException(Of TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' suppressRelogin only skips this re-login; the repeat calls the one-argument
-                    ' overload, which re-logs in on a second session fault.
+                    ' suppressRelogin rethrows the fault; otherwise the repeat follows a re-login.
                     If suppressRelogin = False Then
                         'Timeout situation
                         'set the variable goes to login page and re-login
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
 
                     'return the value from previous call
@@ -487,7 +488,7 @@ Namespace SystemAdminCSProxyService
                 Dim result As MsgBoxResult = ReThrowException(ex)
                 If Not result.Equals(Nothing) Then
                     If result.Equals(MsgBoxResult.Retry) Then
-                        obj = GetClinicEducators(userId)
+                        obj = GetClinicEducators(userId, suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -545,8 +546,8 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' Same as GetOrganizations() except that the first re-login after a session fault can be
-        ''' skipped.
+        ''' Same as GetOrganizations() except that a session fault can be rethrown instead of
+        ''' leading to a re-login.
         ''' </summary>
         Public Function GetOrganizations(suppressRelogin As Boolean) As OrganizationReadOnlyDatasetEntity Implements ISystemAdminClinicService.GetOrganizations
             Dim obj As New OrganizationReadOnlyDatasetEntity
@@ -563,14 +564,15 @@ Namespace SystemAdminCSProxyService
 
             Catch ex As FaultException(Of TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' suppressRelogin only skips this re-login; the repeat calls
-                    ' GetOrganizations(), which re-logs in on a second session fault.
+                    ' suppressRelogin rethrows the fault; otherwise the repeat follows a re-login.
                     If suppressRelogin = False Then
                         'Timeout situation
                         'set the variable goes to login page and re-login
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
 
+                    Else
+                        ReThrowException(ex)
                     End If
 
                     'return the value from previous call
@@ -585,7 +587,7 @@ Namespace SystemAdminCSProxyService
                 Dim result As MsgBoxResult = ReThrowException(ex)
                 If Not result.Equals(Nothing) Then
                     If result.Equals(MsgBoxResult.Retry) Then
-                        obj = GetOrganizations()
+                        obj = GetOrganizations(suppressRelogin)
                     Else
                         CloseApplication()
                     End If

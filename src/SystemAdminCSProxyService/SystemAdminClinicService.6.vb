@@ -197,14 +197,14 @@ Partial Public Class SystemAdminClinicService
             End Using
         Catch ex As FaultException(Of TALMEBEXServiceException)
             If (ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase)) Then
-                ' suppressRelogin only skips signing in on this call. The retry below goes through
-                ' the parameterless overload, which will sign in again if the session is still
-                ' missing.
+                ' With suppressRelogin the fault is rethrown: no sign-in and no retry.
                 If Not suppressRelogin Then
                     _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
 
                     Dim service As IAuthenticationService = _workitem.Services.Get(Of IAuthenticationService)(True)
                     service.Authenticate()
+                Else
+                    ReThrowException(ex)
                 End If
                 wsEntity = GetBloodWorkRiskValues()
             Else
@@ -215,9 +215,8 @@ Partial Public Class SystemAdminClinicService
         Catch ex As Exception
             Select Case ReThrowException(ex)
                 Case MsgBoxResult.Retry
-                    ' Retries also use the parameterless overload, so suppressRelogin does not
-                    ' carry over to them.
-                    wsEntity = GetBloodWorkRiskValues()
+                    ' The retry keeps suppressRelogin.
+                    wsEntity = GetBloodWorkRiskValues(suppressRelogin)
 
                 Case Else
                     CloseApplication()
@@ -327,13 +326,14 @@ Partial Public Class SystemAdminClinicService
             End Using
         Catch ex As FaultException(Of TALMEBEXServiceException)
             If (ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase)) Then
-                ' Same pattern as GetBloodWorkRiskValues(suppressRelogin): the flag affects only
-                ' this call, and both retry paths go through the parameterless overload.
+                ' Same pattern as GetBloodWorkRiskValues(suppressRelogin).
                 If Not suppressRelogin Then
                     _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
 
                     Dim service As IAuthenticationService = _workitem.Services.Get(Of IAuthenticationService)(True)
                     service.Authenticate()
+                Else
+                    ReThrowException(ex)
                 End If
                 incomeGuidelinesReadOnlyDS = GetIncomeGuidelinesReadOnly()
             Else
@@ -344,7 +344,7 @@ Partial Public Class SystemAdminClinicService
         Catch ex As Exception
             Select Case ReThrowException(ex)
                 Case MsgBoxResult.Retry
-                    incomeGuidelinesReadOnlyDS = GetIncomeGuidelinesReadOnly()
+                    incomeGuidelinesReadOnlyDS = GetIncomeGuidelinesReadOnly(suppressRelogin)
 
                 Case Else
                     CloseApplication()
@@ -489,13 +489,14 @@ Partial Public Class SystemAdminClinicService
             End Using
         Catch ex As FaultException(Of TALMEBEXServiceException)
             If (ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase)) Then
-                ' As in the other suppressRelogin overloads, the recursive retry below does not
-                ' pass the flag on.
+                ' As in the other suppressRelogin overloads, the flag rethrows the fault.
                 If Not suppressRelogin Then
                     _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
 
                     Dim service As IAuthenticationService = _workitem.Services.Get(Of IAuthenticationService)(True)
                     service.Authenticate()
+                Else
+                    ReThrowException(ex)
                 End If
                 fmGrowingSeasonROEntity = GetFMGrowingSeasonReadonly()
             Else
@@ -506,7 +507,7 @@ Partial Public Class SystemAdminClinicService
         Catch ex As Exception
             Select Case ReThrowException(ex)
                 Case MsgBoxResult.Retry
-                    fmGrowingSeasonROEntity = GetFMGrowingSeasonReadonly()
+                    fmGrowingSeasonROEntity = GetFMGrowingSeasonReadonly(suppressRelogin)
 
                 Case Else
                     CloseApplication()

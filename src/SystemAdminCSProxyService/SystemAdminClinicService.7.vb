@@ -161,8 +161,8 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' Same call as the parameterless overload. suppressRelogin = True skips the login on the
-        ''' first session-expired fault only.
+        ''' Same call as the parameterless overload. suppressRelogin = True rethrows a
+        ''' session-expired fault instead of logging in.
         ''' </summary>
         Public Function GetUIOutputTemplates(suppressRelogin As Boolean) As UIOutputTemplateDatasetEntity Implements ISystemAdminClinicService.GetUIOutputTemplates
             Dim entity As New UIOutputTemplateDatasetEntity
@@ -179,12 +179,12 @@ Namespace SystemAdminCSProxyService
                 End Using
             Catch ex As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' Suppression covers only this first attempt. The fallback call below goes to
-                    ' the parameterless overload, which logs in again if the session is still
-                    ' missing, so an expired session can still lead to a login from here.
+                    ' With suppressRelogin the fault is rethrown: no login and no fallback call.
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
                     entity = GetUIOutputTemplates()
                 Else
@@ -197,9 +197,8 @@ Namespace SystemAdminCSProxyService
                 Dim msgBoxClicked As MsgBoxResult = ReThrowException(ex)
                 If Not msgBoxClicked.Equals(Nothing) Then
                     If msgBoxClicked.Equals(MsgBoxResult.Retry) Then
-                        ' A retry after a general error also uses the parameterless overload, so
-                        ' suppressRelogin does not carry over to it.
-                        entity = GetUIOutputTemplates()
+                        ' The retry keeps suppressRelogin.
+                        entity = GetUIOutputTemplates(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -288,8 +287,8 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' Same call as the parameterless overload. suppressRelogin = True skips the login on the
-        ''' first session-expired fault only.
+        ''' Same call as the parameterless overload. suppressRelogin = True rethrows a
+        ''' session-expired fault instead of logging in.
         ''' </summary>
         Public Function GetSignaturePadPrompts(suppressRelogin As Boolean) As SignaturePadPromptReadonlyDatasetEntity Implements ISystemAdminClinicService.GetSignaturePadPrompts
             Dim entity As New SignaturePadPromptReadonlyDatasetEntity
@@ -306,11 +305,12 @@ Namespace SystemAdminCSProxyService
                 End Using
             Catch ex As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' As in GetUIOutputTemplates(Boolean), only the first attempt skips the
-                    ' re-login. The parameterless fallback does not skip it.
+                    ' As in GetUIOutputTemplates(Boolean), suppressRelogin rethrows the fault.
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
                     entity = GetSignaturePadPrompts()
                 Else
@@ -323,9 +323,8 @@ Namespace SystemAdminCSProxyService
                 Dim msgBoxClicked As MsgBoxResult = ReThrowException(ex)
                 If Not msgBoxClicked.Equals(Nothing) Then
                     If msgBoxClicked.Equals(MsgBoxResult.Retry) Then
-                        ' The Retry path calls the parameterless overload, which logs in again on
-                        ' expiry whatever suppressRelogin was.
-                        entity = GetSignaturePadPrompts()
+                        ' The retry keeps suppressRelogin.
+                        entity = GetSignaturePadPrompts(suppressRelogin)
                     Else
                         CloseApplication()
                     End If
@@ -480,8 +479,8 @@ Namespace SystemAdminCSProxyService
         End Function
 
         ''' <summary>
-        ''' Same call as the parameterless overload. suppressRelogin = True skips the login on the
-        ''' first session-expired fault only.
+        ''' Same call as the parameterless overload. suppressRelogin = True rethrows a
+        ''' session-expired fault instead of logging in.
         ''' </summary>
         Public Function GetCardREaderTextsReadOnly(suppressRelogin As Boolean) As CardReaderTextReadOnlyDatasetEntity Implements ISystemAdminClinicService.GetCardREaderTextsReadOnly
             Dim entity As New CardReaderTextReadOnlyDatasetEntity
@@ -498,11 +497,12 @@ Namespace SystemAdminCSProxyService
                 End Using
             Catch ex As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
                 If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) Then
-                    ' Only the first attempt skips the re-login. The fallback to the parameterless
-                    ' overload re-logs in on a further expiry.
+                    ' suppressRelogin rethrows the fault; the fallback follows a re-login.
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         _workitem.Services.Get(Of IAuthenticationService)(True).Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
                     entity = GetCardREaderTextsReadOnly()
                 Else
@@ -515,9 +515,8 @@ Namespace SystemAdminCSProxyService
                 Dim msgBoxClicked As MsgBoxResult = ReThrowException(ex)
                 If Not msgBoxClicked.Equals(Nothing) Then
                     If msgBoxClicked.Equals(MsgBoxResult.Retry) Then
-                        ' The Retry path calls the parameterless overload, so suppressRelogin no
-                        ' longer applies.
-                        entity = GetCardREaderTextsReadOnly()
+                        ' The retry keeps suppressRelogin.
+                        entity = GetCardREaderTextsReadOnly(suppressRelogin)
                     Else
                         CloseApplication()
                     End If

@@ -67,8 +67,8 @@ Namespace SystemAdminCSProxyService
         ''' <param name="ex">The raw exception</param>
         ''' <remarks></remarks>
         Private Function ReThrowException(ByVal ex As Exception) As MsgBoxResult
-            ' The Return below is reached only for a CommunicationException. Any other exception
-            ' leaves through the Throw.
+            ' The Return below is reached only for a CommunicationException with a work item. Any
+            ' other exception leaves through a Throw.
             Dim actionByUser As MsgBoxResult = Nothing
 
             If TypeOf ex Is CommunicationException Then
@@ -88,9 +88,9 @@ Namespace SystemAdminCSProxyService
                                   MessageBoxButtons.RetryCancel, _
                                   MessageBoxIcon.Question)
                 Else
-                    ' With no work item, no dialog is shown and Retry is reported, so the caller
-                    ' repeats the call without asking the user.
-                    actionByUser = MsgBoxResult.Retry
+                    ' With no work item, no dialog is shown and the exception is passed on, so the
+                    ' caller neither repeats the call nor closes the application.
+                    Throw New Exception(ex.Message, ex.InnerException)
                 End If
             Else
                 ' Only the message and the inner exception are carried over. The original
@@ -417,8 +417,8 @@ Namespace SystemAdminCSProxyService
 
         End Function
         ''' <summary>
-        ''' Same flow as the parameterless overload, except that the first expired-session fault can
-        ''' skip the login step.
+        ''' Same flow as the parameterless overload, except that an expired-session fault can be
+        ''' rethrown instead of leading to a login.
         ''' </summary>
         Public Function GetHotCardReasons(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.HotCardReasonDatasetEntity Implements ISystemAdminClinicService.GetHotCardReasons
 
@@ -440,17 +440,16 @@ Namespace SystemAdminCSProxyService
             Catch ex As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
 
                 If (ex.Message.Equals("Session does not exist", System.StringComparison.CurrentCultureIgnoreCase)) Then
-                    ' When suppressRelogin is True, only this first login is skipped. The call
-                    ' below goes through the parameterless overload, which logs in again if the
-                    ' server still reports no session.
+                    ' When suppressRelogin is True, the fault is rethrown: no login, no repeat.
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         Dim authService As IAuthenticationService = _workitem.Services.Get(Of IAuthenticationService)(True)
                         authService.Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
-                    ' This calls the parameterless overload, so suppressRelogin is not carried
-                    ' into the repeat call. A Retry from the connectivity dialog below also goes
-                    ' through the parameterless overload.
+                    ' The repeat follows the login. A Retry from the connectivity dialog below
+                    ' keeps suppressRelogin.
                     returnValue = GetHotCardReasons()
                 Else
                     ReThrowException(ex)
@@ -468,7 +467,7 @@ Namespace SystemAdminCSProxyService
                     ' Option #1 - allow the exception to propogate, as when a user selects Retry from 
                     ' within the UI Exception Handler. Normal flow of control continues.
                     If uimsg.Equals(MsgBoxResult.Retry) Then
-                        returnValue = GetHotCardReasons()
+                        returnValue = GetHotCardReasons(suppressRelogin)
                     Else
                         ' Option #2 - Shutdown the application due to the Abort action by the user or default 
                         ' when the message box is instantiated
@@ -540,8 +539,8 @@ Namespace SystemAdminCSProxyService
 
         End Function
         ''' <summary>
-        ''' Same flow as the parameterless overload, except that the first expired-session fault can
-        ''' skip the login step.
+        ''' Same flow as the parameterless overload, except that an expired-session fault can be
+        ''' rethrown instead of leading to a login.
         ''' </summary>
         Public Function GetGrowthData(ByVal suppressRelogin As Boolean) As TALMEBEX.Services.SystemAdministration.BusinessObjects.GrowthDataDatasetEntity Implements ISystemAdminClinicService.GetGrowthData
 
@@ -563,12 +562,13 @@ Namespace SystemAdminCSProxyService
             Catch ex As FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
 
                 If (ex.Message.Equals("Session does not exist", System.StringComparison.CurrentCultureIgnoreCase)) Then
-                    ' As in the hot card overload, suppressRelogin only skips this login. The
-                    ' parameterless call below may still log in.
+                    ' As in the hot card overload, suppressRelogin rethrows the fault.
                     If Not suppressRelogin Then
                         _workitem.RootWorkItem.Items.Add(True, "SetForLoginAgain")
                         Dim authService As IAuthenticationService = _workitem.Services.Get(Of IAuthenticationService)(True)
                         authService.Authenticate()
+                    Else
+                        ReThrowException(ex)
                     End If
                     returnValue = GetGrowthData()
                 Else
@@ -587,7 +587,7 @@ Namespace SystemAdminCSProxyService
                     ' Option #1 - allow the exception to propogate, as when a user selects Retry from 
                     ' within the UI Exception Handler. Normal flow of control continues.
                     If uimsg.Equals(MsgBoxResult.Retry) Then
-                        returnValue = GetGrowthData()
+                        returnValue = GetGrowthData(suppressRelogin)
                     Else
                         ' Option #2 - Shutdown the application due to the Abort action by the user or default 
                         ' when the message box is instantiated
