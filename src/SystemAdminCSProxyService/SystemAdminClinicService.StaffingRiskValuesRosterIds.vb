@@ -95,7 +95,7 @@ Partial Public Class SystemAdminClinicService
                         End If
                     End If
                 End If
-                clinicStaffingDS = client.SaveClinicStaffingProfiles(DirectCast(entity, ClinicStaffingProfileDatasetEntity))
+                clinicStaffingDS = client.SaveClinicStaffingProfiles(entity)
 
             End Using
         Catch ex As FaultException(Of TALMEBEXServiceException)
@@ -540,7 +540,7 @@ Partial Public Class SystemAdminClinicService
                         End If
                     End If
                 End If
-                emergencyPrepDS = client.SaveEmergencyPrep(DirectCast(entity, EmergencyPrepDataSetEntity))
+                emergencyPrepDS = client.SaveEmergencyPrep(entity)
             End Using
         Catch ex As FaultException(Of TALMEBEXServiceException)
             If (ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase)) Then

@@ -25,18 +25,18 @@ Partial Public Class SystemAdminClinicService
     ''' </summary>
     Public Function GetSurvey(ByVal Id As Guid) As SurveyDatasetEntity Implements ISystemAdminClinicService.GetSurvey
         Dim data As SurveyDatasetEntity = Nothing
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
-                ' If no "SessionID" item exists, miscInfoEntryID keeps its default value and the
+                ' If no "SessionID" item exists, sessionID keeps its default value and the
                 ' call still goes ahead with it.
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
 
                 End If
 
-                data = local.GetSurvey(miscInfoEntryID, Id)
+                data = client.GetSurvey(sessionID, Id)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -81,22 +81,22 @@ Partial Public Class SystemAdminClinicService
     ''' </summary>
     Public Function SaveSurvey(ByVal Id As Guid, ByVal entity As SurveyDatasetEntity) As SurveyDatasetEntity Implements ISystemAdminClinicService.SaveSurvey
         Dim data As SurveyDatasetEntity = Nothing
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Dim reloginSessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
                 ' When _workitem is Nothing, the entity goes out with whatever SessionID it
                 ' already holds.
                 If _workitem IsNot Nothing Then
                     If _workitem.Items.Contains("SessionID") Then
-                        miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
-                        If entity.SessionID.Equals(miscInfoEntryID) = False Then
-                            entity.SessionID = miscInfoEntryID
+                        sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                        If entity.SessionID.Equals(sessionID) = False Then
+                            entity.SessionID = sessionID
                         End If
                     End If
                 End If
 
-                data = local.SaveSurvey(Id, entity)
+                data = client.SaveSurvey(Id, entity)
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
             If ex.Message.Equals("Session does not exist", StringComparison.CurrentCultureIgnoreCase) = True Then
@@ -141,15 +141,15 @@ Partial Public Class SystemAdminClinicService
         ' Starts as an empty entity. Paths that neither get a result from the service nor retry
         ' therefore hand the caller this object rather than Nothing.
         Dim data As SurveyDatasetEntity = New SurveyDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
-                data = local.GetNewSurvey(miscInfoEntryID)
+                data = client.GetNewSurvey(sessionID)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -179,18 +179,18 @@ Partial Public Class SystemAdminClinicService
     Public Function GetSurveySearchResults(ByVal surveyName As String, ByVal clinicID As System.Nullable(Of Integer), ByVal localAgencyID As System.Nullable(Of Short), ByVal startDate As System.Nullable(Of Date), ByVal endDate As System.Nullable(Of Date)) As SurveySearchResultsDatasetEntity Implements ISystemAdminClinicService.GetSurveySearchResults
 
         Dim data As SurveySearchResultsDatasetEntity = New SurveySearchResultsDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
 
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
                 ' The nullable filters are passed through unchanged; this method neither checks
                 ' them nor fills in defaults.
-                data = local.GetSurveySearch(miscInfoEntryID, surveyName, clinicID, localAgencyID, startDate, endDate)
+                data = client.GetSurveySearch(sessionID, surveyName, clinicID, localAgencyID, startDate, endDate)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -219,15 +219,15 @@ Partial Public Class SystemAdminClinicService
     End Function
     Public Function GetWaitList() As WaitlistDatasetEntity Implements ISystemAdminClinicService.GetWaitList
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
-                data = local.GetWaitList(miscInfoEntryID)
+                data = client.GetWaitList(sessionID)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -260,16 +260,16 @@ Partial Public Class SystemAdminClinicService
     ''' </summary>
     Public Function GetWaitList(ByVal suppressRelogin As Boolean) As WaitlistDatasetEntity Implements ISystemAdminClinicService.GetWaitList
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
 
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
-                data = local.GetWaitList(miscInfoEntryID)
+                data = client.GetWaitList(sessionID)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -306,22 +306,22 @@ Partial Public Class SystemAdminClinicService
         ' Returned as is, an empty entity, when the user's answer neither retries nor closes the
         ' application.
         Dim data As WaitlistDatasetEntity = New WaitlistDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Dim reloginSessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
                 ' Same session rule as SaveSurvey: the entity carries the session, and it is
                 ' updated before sending.
                 If _workitem IsNot Nothing Then
                     If _workitem.Items.Contains("SessionID") Then
-                        miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
-                        If entity.SessionID.Equals(miscInfoEntryID) = False Then
-                            entity.SessionID = miscInfoEntryID
+                        sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                        If entity.SessionID.Equals(sessionID) = False Then
+                            entity.SessionID = sessionID
                         End If
                     End If
                 End If
 
-                data = local.SaveWaitList(entity)
+                data = client.SaveWaitList(entity)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -356,16 +356,16 @@ Partial Public Class SystemAdminClinicService
     End Function
     Public Function GetSignaturepad() As SignaturePadDatasetEntity Implements ISystemAdminClinicService.GetSignaturepad
         Dim data As SignaturePadDatasetEntity = New SignaturePadDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 ' If no "SessionID" item exists, the default value is sent.
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
-                data = local.GetSignaturepad(miscInfoEntryID)
+                data = client.GetSignaturepad(sessionID)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -393,21 +393,21 @@ Partial Public Class SystemAdminClinicService
     End Function
     Public Function SaveSignaturepad(ByVal entity As SignaturePadDatasetEntity) As SignaturePadDatasetEntity Implements ISystemAdminClinicService.SaveSignaturepad
         Dim data As SignaturePadDatasetEntity = New SignaturePadDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Dim reloginSessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
                 ' When _workitem is Nothing, the entity keeps its existing SessionID.
                 If _workitem IsNot Nothing Then
                     If _workitem.Items.Contains("SessionID") Then
-                        miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
-                        If entity.SessionID.Equals(miscInfoEntryID) = False Then
-                            entity.SessionID = miscInfoEntryID
+                        sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                        If entity.SessionID.Equals(sessionID) = False Then
+                            entity.SessionID = sessionID
                         End If
                     End If
                 End If
 
-                data = local.SaveSignaturepad(entity)
+                data = client.SaveSignaturepad(entity)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -444,16 +444,16 @@ Partial Public Class SystemAdminClinicService
 
     Public Function GetClinicEducator() As ClinicEducatorDatasetEntity Implements ISystemAdminClinicService.GetClinicEducator
         Dim data As ClinicEducatorDatasetEntity = New ClinicEducatorDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
 
                 ' If no "SessionID" item exists, the default value is sent.
                 If _workitem.Items.Contains("SessionID") Then
-                    miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                    sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
                 End If
 
-                data = local.GetClinicEducator(miscInfoEntryID)
+                data = client.GetClinicEducator(sessionID)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
@@ -481,21 +481,21 @@ Partial Public Class SystemAdminClinicService
     End Function
     Public Function SaveClinicEducator(ByVal entity As ClinicEducatorDatasetEntity) As ClinicEducatorDatasetEntity Implements ISystemAdminClinicService.SaveClinicEducator
         Dim data As ClinicEducatorDatasetEntity = New ClinicEducatorDatasetEntity()
-        Dim miscInfoEntryID As System.Guid
+        Dim sessionID As System.Guid
         Dim reloginSessionID As System.Guid
         Try
-            Using local As New SystemAdminClinicServicesServiceClient(_endPoint)
+            Using client As New SystemAdminClinicServicesServiceClient(_endPoint)
                 ' When _workitem is Nothing, the entity keeps its existing SessionID.
                 If _workitem IsNot Nothing Then
                     If _workitem.Items.Contains("SessionID") Then
-                        miscInfoEntryID = CType(_workitem.Items.Get("SessionID"), System.Guid)
-                        If entity.SessionID.Equals(miscInfoEntryID) = False Then
-                            entity.SessionID = miscInfoEntryID
+                        sessionID = CType(_workitem.Items.Get("SessionID"), System.Guid)
+                        If entity.SessionID.Equals(sessionID) = False Then
+                            entity.SessionID = sessionID
                         End If
                     End If
                 End If
 
-                data = local.SaveClinicEducator(entity)
+                data = client.SaveClinicEducator(entity)
 
             End Using
         Catch ex As System.ServiceModel.FaultException(Of TALMEBEX.Services.Base.BusinessObjects.TALMEBEXServiceException)
